@@ -19,6 +19,8 @@ Partial Class frmMain
 
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.tmrScan = New System.Windows.Forms.Timer(Me.components)
         Me.txtItems = New DropScanner.TransparentRichTextBox()
         Me.btnSettings = New System.Windows.Forms.Button()
         Me.SuspendLayout()
@@ -43,6 +45,11 @@ Partial Class frmMain
         Me.btnSettings.Text = "Settings"
         Me.btnSettings.UseVisualStyleBackColor = True
         '
+        'tmrScan
+        '
+        Me.tmrScan.Enabled = True
+        Me.tmrScan.Interval = 1000
+        '
         'frmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -58,4 +65,5 @@ Partial Class frmMain
 
     Friend WithEvents txtItems As TransparentRichTextBox
     Friend WithEvents btnSettings As Button
+    Friend WithEvents tmrScan As Timer
 End Class
