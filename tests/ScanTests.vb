@@ -17,7 +17,10 @@ Public Class ScanTests
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If game IsNot Nothing Then game.Kill()
+        If game IsNot Nothing Then
+            game.Kill()
+            game.WaitForExit()
+        End If
         MyProject.Forms.frmSettings.Dispose()
         MyProject.Forms.frmMain.Dispose()
     End Sub
