@@ -1,6 +1,11 @@
 Public Class frmSettings
 
     ''' <summary>
+    ''' Set by btnApply_Click once every field, the whitelist too, has been applied.
+    ''' </summary>
+    Private applied As Boolean
+
+    ''' <summary>
     ''' Fills the controls from the stored settings. The stored radius is used directly as the combo
     ''' index, because item N of the list is the text "N" (for example, radius 3 selects "3").
     ''' </summary>
@@ -31,13 +36,15 @@ Public Class frmSettings
     End Sub
 
     ''' <summary>
-    ''' PerformClick runs btnApply_Click first. Save and Close then run even if a field failed
-    ''' there, so only the values applied before that failure are saved.
+    ''' PerformClick runs btnApply_Click first. Save and Close run only if every field was applied
+    ''' there; after a failure nothing is saved and the dialog stays open.
     ''' </summary>
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOk.Click
         btnApply.PerformClick()
-        My.Settings.Save()
-        Me.Close()
+        If applied Then
+            My.Settings.Save()
+            Me.Close()
+        End If
     End Sub
 
     ''' <summary>
@@ -46,6 +53,7 @@ Public Class frmSettings
     ''' are left untouched.
     ''' </summary>
     Private Sub btnApply_Click(sender As Object, e As EventArgs) Handles btnApply.Click
+        applied = False
         Try
             My.Settings.memXpos = Integer.Parse(txtPlayerX.Text)
         Catch ex As Exception
@@ -95,6 +103,7 @@ Public Class frmSettings
             ' the main window's whitelist and the saved text as they were.
             frmMain.spriteWhitelist = frmMain.parseWhitelist(txtWhiteList.Text)
             My.Settings.whitelist = txtWhiteList.Text
+            applied = True
         Catch ex As Exception
             MessageBox.Show("Error in itemlist")
         End Try

@@ -83,6 +83,19 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub okWithBadFieldSavesNothingAndStaysOpen()
+        MySettings.Default.memXpos = 5
+        MySettings.Default.Save()
+        Dim settings As frmSettings = openSettings()
+        settings.txtPlayerX.Text = "123"
+        settings.txtMapOffsetY.Text = "abc"
+        Assert.Equal(1, clickClosingMessages(settings.btnOk))
+        Assert.True(settings.Visible)
+        MySettings.Default.Reload()
+        Assert.Equal(5, MySettings.Default.memXpos)
+    End Sub
+
+    <Fact>
     Public Sub badFieldRestoresItAndLeavesLaterFieldsUnapplied()
         MySettings.Default.memOffsetX = 9
         MySettings.Default.radius = 2
