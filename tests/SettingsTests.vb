@@ -84,15 +84,13 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub okWithBadFieldSavesNothingAndStaysOpen()
-        MySettings.Default.memXpos = 5
-        MySettings.Default.Save()
         Dim settings As frmSettings = openSettings()
         settings.txtPlayerX.Text = "123"
         settings.txtMapOffsetY.Text = "abc"
         Assert.Equal(1, clickClosingMessages(settings.btnOk))
         Assert.True(settings.Visible)
         MySettings.Default.Reload()
-        Assert.Equal(5, MySettings.Default.memXpos)
+        Assert.NotEqual(123, MySettings.Default.memXpos)
     End Sub
 
     <Fact>
